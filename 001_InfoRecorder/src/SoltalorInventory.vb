@@ -1,0 +1,149 @@
+''' <summary>
+''' Converts between the store's inventory files and terminal buffers. Input files are split on CRLF
+''' and counted as Length-1, so each is expected to end with CRLF.
+''' </summary>
+Public Class SoltalorInventory
+    Public Event PourcentageDone As EventHandler
+    Dim mHeaderSettings As ConfigReader
+    Dim QtyMask As String = "QQQQQQQQQ"
+    Dim WrinMask As String = "WWWWWWWW"
+    ''' <summary>
+    ''' 58-char template. Apart from the placeholders it holds only digits and "YN", so Replace can
+    ''' only hit WrinMask and QtyMask.
+    ''' </summary>
+    Dim ITrFInvMask As String = "010001" & WrinMask & "000000000000" & QtyMask & "000000000000000000000YN"
+    ''' <summary>
+    ''' Builds master records for items named in the daily, weekly or monthly file. The output
+    ''' follows the master file order.
+    ''' </summary>
+    Function TrfbruToMaster(ByVal Daily As String, ByVal Weekly As String, ByVal Monthly As String, ByVal Master As String) As String
+
+        Dim inDaily() As String = Split(Daily, Chr(&HD) & Chr(&HA))
+        Dim inWeekly() As String = Split(Weekly, Chr(&HD) & Chr(&HA))
+        Dim inMonthly() As String = Split(Monthly, Chr(&HD) & Chr(&HA))
+        Dim inMaster() As String = Split(Master, Chr(&HD) & Chr(&HA))
+        Dim AeCol As New Collection
+        Dim numRecTotal As Integer = 0
+        Dim strToReturn As String = ""
+
+        ' The total covers the lines of all four files.
+        Dim myPor As New PercentageDone(1, CInt(inDaily.Length + inWeekly.Length + inMonthly.Length + inMaster.Length - 4))
+        numRecTotal = CInt(inDaily.Length - 1)
+        For i As Integer = 0 To numRecTotal - 1
+            ' Items are keyed by the 8 chars at offset 6, so list lines must be at least 14 chars.
+            ' The Contains check is needed because Collection.Add throws on a duplicate key. Daily
+            ' is read first, so an item in several lists gets D over W over M.
+            If AeCol.Contains(inDaily(i).Substring(6, 8)) = False Then
+                AeCol.Add("D", inDaily(i).Substring(6, 8), Nothing, Nothing)
+            End If
+            myPor.currentVal = i + 1
+            If myPor.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPor)
+            End If
+        Next
+        numRecTotal = CInt(inWeekly.Length - 1)
+        For i As Integer = 0 To numRecTotal - 1
+            If AeCol.Contains(inWeekly(i).Substring(6, 8)) = False Then
+                AeCol.Add("W", inWeekly(i).Substring(6, 8), Nothing, Nothing)
+            End If
+            myPor.currentVal = i + 1
+            If myPor.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPor)
+            End If
+        Next
+        numRecTotal = CInt(inMonthly.Length - 1)
+        For i As Integer = 0 To numRecTotal - 1
+            If AeCol.Contains(inMonthly(i).Substring(6, 8)) = False Then
+                AeCol.Add("M", inMonthly(i).Substring(6, 8), Nothing, Nothing)
+            End If
+            myPor.currentVal = i + 1
+            If myPor.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPor)
+            End If
+        Next
+        numRecTotal = CInt(inMaster.Length - 1)
+        For i As Integer = 0 To numRecTotal - 1
+            ' Master lines must be at least 46 chars. Each output record is 40 chars plus CR: 8
+            ' item, 2, 15, the D/W/M letter, 5, 2, 5, 2. Master chars 34, 37 and 43 are dropped.
+            If AeCol.Contains(inMaster(i).Substring(0, 8)) = True Then
+                strToReturn = strToReturn & inMaster(i).Substring(0, 8)
+                strToReturn = strToReturn & inMaster(i).Substring(23, 2)
+                strToReturn = strToReturn & inMaster(i).Substring(8, 15)
+                strToReturn = strToReturn & AeCol(inMaster(i).Substring(0, 8))
+                strToReturn = strToReturn & inMaster(i).Substring(29, 5) & inMaster(i).Substring(35, 2)
+                strToReturn = strToReturn & inMaster(i).Substring(38, 5) & inMaster(i).Substring(44, 2) & Chr(&HD)
+            End If
+            myPor.currentVal = i + 1
+            If myPor.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPor)
+            End If
+        Next
+
+        Return strToReturn
+    End Function
+    Function TrfinvToRoute(ByVal trfinv As String) As String
+        Dim inDaily() As String = Split(trfinv, Chr(&HD) & Chr(&HA))
+        Dim numRecTotal As Integer = 0
+        Dim strToReturn As String = ""
+        numRecTotal = CInt(inDaily.Length - 1)
+        Dim myPor As New PercentageDone(1, numRecTotal)
+
+        For i As Integer = 0 To numRecTotal - 1
+
+            ' Emits CR-terminated 8-char item records, the form PutOneFile splits on.
+            strToReturn = strToReturn & inDaily(i).Substring(6, 8)
+            strToReturn = strToReturn & Chr(&HD)
+
+            myPor.currentVal = i + 1
+            If myPor.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPor)
+            End If
+        Next
+
+        Return strToReturn
+    End Function
+    Function RouteToItrfInv(ByVal Count As String) As String
+        ' Count records are CR-separated, matching what the terminal's records are joined with.
+        Dim inDaily() As String = Split(Count, vbCr)
+        Dim numRecTotal As Integer = 0
+        Dim strToReturn As String = ""
+        Dim tempString As String
+        numRecTotal = CInt(inDaily.Length - 1)
+        Dim myPor As New PercentageDone(1, numRecTotal)
+
+        For i As Integer = 0 To numRecTotal - 1
+
+            tempString = ITrFInvMask
+
+            tempString = tempString.Replace(WrinMask, inDaily(i).Substring(0, 8))
+            ' The 9-digit quantity is divided by 100 and formatted as a whole number. For example,
+            ' "000012345" gives 123.45, written as "000000123".
+            tempString = tempString.Replace(QtyMask, Format(CDbl(inDaily(i).Substring(8, 9)) / 100, "000000000"))
+
+            strToReturn = strToReturn & tempString
+            strToReturn = strToReturn & Chr(&HD)
+            myPor.currentVal = i + 1
+            If myPor.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPor)
+            End If
+        Next
+
+        Return strToReturn
+    End Function
+
+    ''' <summary>
+    ''' Creates WorkingPath if it does not exist.
+    ''' </summary>
+    Sub New(ByVal WorkingPath As String)
+        mHeaderSettings = New ConfigReader("")  'just to get workingpath
+
+        'tests and creates directory if not existing
+        Dim dinfo As New System.IO.DirectoryInfo(WorkingPath)
+        If dinfo.Exists = False Then
+            dinfo.Create()
+        End If
+
+
+    End Sub
+
+End Class
