@@ -69,14 +69,14 @@ Public Class ConfigReader
                     Dim ConfChildNode As XmlNode = xmldoc.SelectSingleNode("//configuration/connectionStrings")
                     If Not ConfChildNode Is Nothing Then
                         For Each elm As Xml.XmlNode In ConfChildNode
-                            Setting = elm.Attributes.Item("name").Value
+                            Setting = elm.Attributes.ItemOf("name").Value
                             ' Keeps the text after the last "Settings.", so "My.MySettings.Conn"
                             ' gives "Conn". If "Settings." is absent, LastIndexOf gives -1 and the
                             ' first 8 characters are dropped.
                             Setting = Setting.Substring(Setting.LastIndexOf("Settings.") + 9)
                             If Not MyDico.Contains(Setting) Then
 
-                                m_AllSetting.Add(Setting, elm.Attributes.Item("connectionString").Value)
+                                m_AllSetting.Add(Setting, elm.Attributes.ItemOf("connectionString").Value)
                                 MyDico.Add(Setting, Setting)
                             End If
                         Next
@@ -94,11 +94,11 @@ Public Class ConfigReader
                         ' section is skipped.
                         If FirstsSer.Name = "setting" Then
                             For Each elm As Xml.XmlNode In FirstsSer.ParentNode
-                                If Not MyDico.Contains(elm.Attributes.Item("name").Value) Then
+                                If Not MyDico.Contains(elm.Attributes.ItemOf("name").Value) Then
                                     ' The value is the element's InnerText, which includes the
                                     ' text of its nested value element.
-                                    m_AllSetting.Add(elm.Attributes.Item("name").Value, elm.InnerText)
-                                    MyDico.Add(elm.Attributes.Item("name").Value, elm.Attributes.Item("name").Value)
+                                    m_AllSetting.Add(elm.Attributes.ItemOf("name").Value, elm.InnerText)
+                                    MyDico.Add(elm.Attributes.ItemOf("name").Value, elm.Attributes.ItemOf("name").Value)
                                 End If
                             Next
                         End If
@@ -112,9 +112,9 @@ Public Class ConfigReader
                         Dim FirstsSer As XmlNode = locate(ConfChildNode, "setting")
                         If FirstsSer.Name = "setting" Then
                             For Each elm As Xml.XmlNode In FirstsSer.ParentNode
-                                If Not MyDico.Contains(elm.Attributes.Item("name").Value) Then
-                                    m_AllSetting.Add(elm.Attributes.Item("name").Value, elm.InnerText)
-                                    MyDico.Add(elm.Attributes.Item("name").Value, elm.Attributes.Item("name").Value)
+                                If Not MyDico.Contains(elm.Attributes.ItemOf("name").Value) Then
+                                    m_AllSetting.Add(elm.Attributes.ItemOf("name").Value, elm.InnerText)
+                                    MyDico.Add(elm.Attributes.ItemOf("name").Value, elm.Attributes.ItemOf("name").Value)
                                 End If
                             Next
                         End If
