@@ -129,6 +129,8 @@ Public Class InfoRecorder
                 Else
                     Throw New Exception("Not able to sync")
                 End If
+            Else
+                Throw New Exception("Not able to sync")
             End If
 
 
@@ -182,6 +184,8 @@ Public Class InfoRecorder
                 Else
                     Throw New Exception("Not able to sync")
                 End If
+            Else
+                Throw New Exception("Not able to sync")
             End If
 
         Catch t As TimeoutException
