@@ -89,13 +89,26 @@ Public Class Main
 
         Dim StrCount As String = ""
         Dim TxCount As StringToTextFile
+        Dim CountCopy As String = MyCount.FullName & ".previous"
         TxCount = New StringToTextFile(MyCount.FullName)
         Try
 
             StrCount = MyInfoRec.GetCount()
+            ' The count about to be overwritten is kept beside it as the previous count.
+            If File.Exists(MyCount.FullName) Then
+                File.Delete(CountCopy)
+                File.Move(MyCount.FullName, CountCopy)
+            End If
             ' "Done" is shown only when PutTotext returns True; a False return shows nothing.
             If TxCount.PutTotext(StrCount, False) Then
                 MsgBox("Done")
+                If File.Exists(CountCopy) And File.Exists(MyMacMaster.FullName) Then
+                    Dim CompareCounts As New Compare
+                    CompareCounts.Count = New FileInfo(MyCount.FullName)
+                    CompareCounts.CountCopy = New FileInfo(CountCopy)
+                    CompareCounts.Master = MyMacMaster
+                    CompareCounts.Show()
+                End If
             End If
 
         Catch ex As Exception
