@@ -182,7 +182,7 @@ Public Class frmMain
     End Sub
     ''' <summary>
     ''' Returns True only when the first table has at least one row. A missing file leaves ds as it
-    ''' was.
+    ''' was; a file found replaces it, so that a second load does not add its rows again.
     ''' </summary>
     Private Function XMLToDS(ByRef ds As DataSet) As Boolean
         Dim bReturn As Boolean = False
@@ -190,6 +190,7 @@ Public Class frmMain
 
             Dim oFI As New System.IO.FileInfo(msConfigFile)
             If oFI.Exists Then
+                ds = New DataSet
                 ds.ReadXml(msConfigFile)
             End If
 
@@ -363,7 +364,8 @@ Public Class frmMain
 
     Private Sub cmdOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpen.Click
         Try
-            Me.RunMyProccess(Me.sEXE)
+            ' The full path, as Mono maps sEXE's backslashes for the file checks but not for Start.
+            Me.RunMyProccess(System.IO.Path.GetFullPath(Me.sEXE))
         Catch ex As Exception
         End Try
     End Sub
