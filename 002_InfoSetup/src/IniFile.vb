@@ -17,7 +17,7 @@ Public Module IniFile
             Line = Line.Trim
             If Line.StartsWith("[") AndAlso Line.EndsWith("]") Then
                 Current = Line.Substring(1, Line.Length - 2)
-            ElseIf SameName(Current, Section) AndAlso Line.Contains("=") AndAlso SameName(Line.Split("="c)(0).Trim, Key) Then
+            ElseIf SameName(Current, Section) AndAlso IsKey(Line, Key) Then
                 Return Line.Substring(Line.IndexOf("="c) + 1).Trim
             End If
         Next
@@ -38,7 +38,7 @@ Public Module IniFile
                 Current = Line.Substring(1, Line.Length - 2)
                 If SameName(Current, Section) Then InsertAt = i + 1
             ElseIf SameName(Current, Section) AndAlso Line <> "" Then
-                If Line.Contains("=") AndAlso SameName(Line.Split("="c)(0).Trim, Key) Then
+                If IsKey(Line, Key) Then
                     Lines.RemoveAt(i)
                     InsertAt = i
                     Exit For
@@ -53,6 +53,10 @@ Public Module IniFile
         Lines.Insert(InsertAt, Key & "=" & Value)
         System.IO.File.WriteAllLines(IniPath(), Lines.ToArray)
     End Sub
+
+    Private Function IsKey(ByVal Line As String, ByVal Key As String) As Boolean
+        Return Line.Contains("=") AndAlso SameName(Line.Split("="c)(0).Trim, Key)
+    End Function
 
     Private Function SameName(ByVal A As String, ByVal B As String) As Boolean
         Return String.Equals(A, B, StringComparison.OrdinalIgnoreCase)

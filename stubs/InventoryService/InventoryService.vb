@@ -25,12 +25,16 @@ Public Class InventoryService
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
 
+    Private Shared Function Key(ByVal Kind As String, ByVal Resto As String, ByVal Cycle As Integer) As String
+        Return Kind & "|" & Resto & "|" & Cycle
+    End Function
+
     Private Function Push(ByVal Kind As String, ByVal Resto As String, ByVal Cycle As Integer, ByVal Filedata As ArrayOfString) As Boolean
         Dim List As New ArrayOfString
         If Filedata IsNot Nothing Then List.AddRange(Filedata)
         SyncLock Lists
-            Lists(Kind & "|" & Resto & "|" & Cycle) = List
-            Pushed(Kind & "|" & Resto & "|" & Cycle) = Date.Now
+            Lists(Key(Kind, Resto, Cycle)) = List
+            Pushed(Key(Kind, Resto, Cycle)) = Date.Now
         End SyncLock
         Return True
     End Function
@@ -41,7 +45,7 @@ Public Class InventoryService
     Private Function Stored(ByVal Kind As String, ByVal Resto As String, ByVal Cycle As Integer) As ArrayOfString
         Dim List As New ArrayOfString
         SyncLock Lists
-            If Lists.ContainsKey(Kind & "|" & Resto & "|" & Cycle) Then List.AddRange(Lists(Kind & "|" & Resto & "|" & Cycle))
+            If Lists.ContainsKey(Key(Kind, Resto, Cycle)) Then List.AddRange(Lists(Key(Kind, Resto, Cycle)))
         End SyncLock
         Return List
     End Function
@@ -51,7 +55,7 @@ Public Class InventoryService
     ''' </summary>
     Private Function LastPushed(ByVal Kind As String, ByVal Resto As String, ByVal Cycle As Integer) As Date
         SyncLock Lists
-            If Pushed.ContainsKey(Kind & "|" & Resto & "|" & Cycle) Then Return Pushed(Kind & "|" & Resto & "|" & Cycle)
+            If Pushed.ContainsKey(Key(Kind, Resto, Cycle)) Then Return Pushed(Key(Kind, Resto, Cycle))
         End SyncLock
         Return Date.MinValue
     End Function
