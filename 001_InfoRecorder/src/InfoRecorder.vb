@@ -158,7 +158,7 @@ Public Class InfoRecorder
                 'The SYNC command must always return successfully before any other commands are issued.
                 If RegCommand(FileCommand) = True Then
                     numRecTotal = CInt(strToSplit.Length - 1)
-                    Call PutNumRecord(numRecTotal)
+                    If PutNumRecord(numRecTotal) = False Then Return False
                     Dim myPor As New PercentageDone(1, numRecTotal)
                     Dim ret As String
 
@@ -171,7 +171,7 @@ Public Class InfoRecorder
                         ' False is returned. The port is still closed in Finally.
                         MyWrite(strToSplit(i) & MCD_END_OF_RECORD)
                         ret = MyRead(1)
-                        If ret.Substring(0, 1) <> CStr(MCD_ACK_CMD) Then
+                        If Left(ret, 1) <> CStr(MCD_ACK_CMD) Then
                             Return False
                         End If
                     Next
@@ -270,7 +270,7 @@ Public Class InfoRecorder
         MyWrite(MCD_HOST_TYPE_CMD & MyCommand & MCD_END_OF_RECORD & MCD_NULL_CHAR)
         Dim ret As String = MyRead(4)
 
-        If ret.Substring(1, 2) = MCD_TERM_TYPE_CMD & MyCommand Then
+        If Mid(ret, 2, 2) = MCD_TERM_TYPE_CMD & MyCommand Then
             MyWrite(MCD_ACK_CMD)
             Return True
         Else
@@ -284,7 +284,7 @@ Public Class InfoRecorder
         ' test.
         Dim retstr As String = MyRead(7)
 
-        If retstr.Length = 7 And retstr.Substring(0, 1) = MCD_LENGTH_CMD Then
+        If retstr.Length = 7 AndAlso retstr.Substring(0, 1) = MCD_LENGTH_CMD Then
             MyWrite(MCD_ACK_CMD)
             Return CInt(retstr.Substring(1, 5))
         Else
@@ -298,7 +298,7 @@ Public Class InfoRecorder
         ' than five digits.
         MyWrite(MCD_LENGTH_CMD & Format(MyNumRec, "00000") & MCD_END_OF_RECORD)
         retstr = MyRead(1)
-        If retstr.Substring(0, 1) = MCD_ACK_CMD Then
+        If Left(retstr, 1) = MCD_ACK_CMD Then
             Return True
         Else
             Return False
@@ -308,7 +308,7 @@ Public Class InfoRecorder
     Private Function GetEndOfFile() As Boolean
         ' Waits for 2 bytes, but only the first is checked.
         Dim retstr As String = MyRead(2)
-        If retstr.Substring(0, 1) = MCD_END_OF_FILE_CMD Then
+        If Left(retstr, 1) = MCD_END_OF_FILE_CMD Then
             MyWrite(MCD_ACK_CMD)
             Return True
         Else
@@ -318,7 +318,7 @@ Public Class InfoRecorder
     Private Function PutEndOfFile() As Boolean
         MyWrite(MCD_END_OF_FILE_CMD & MCD_END_OF_RECORD)
         Dim retstr As String = MyRead(1)
-        If retstr.Substring(0, 1) = MCD_ACK_CMD Then
+        If Left(retstr, 1) = MCD_ACK_CMD Then
             Return True
         Else
             Return False

@@ -12,6 +12,7 @@ Public Class SerialTests
         Public ReadOnly Port As New System.IO.Ports.SerialPort(Folder.File("COM1"))
         Private ReadOnly Socat As Process
         Private Term As Terminal.Terminal
+        Private Script As System.IO.Ports.SerialPort
 
         Public Sub New(ByVal WithTerminal As Boolean)
             Socat = Process.Start("socat", "pty,link=" & Folder.File("COM1") & ",raw,echo=0 pty,link=" & Folder.File("TERM1") & ",raw,echo=0")
@@ -25,8 +26,30 @@ Public Class SerialTests
             End If
         End Sub
 
+        ''' <summary>
+        ''' A terminal that reads the given number of bytes from the host before each reply, and
+        ''' then falls silent.
+        ''' </summary>
+        Public Sub Answer(ByVal ParamArray Steps() As Object)
+            Script = New System.IO.Ports.SerialPort(Folder.File("TERM1"))
+            Script.Open()
+            Call New Threading.Thread(
+                Sub()
+                    Try
+                        For i As Integer = 0 To Steps.Length - 1 Step 2
+                            For n As Integer = 1 To CInt(Steps(i))
+                                Script.ReadByte()
+                            Next
+                            Script.Write(CStr(Steps(i + 1)))
+                        Next
+                    Catch ex As Exception
+                    End Try
+                End Sub).Start()
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
             If Term IsNot Nothing Then Term.Stop()
+            If Script IsNot Nothing Then Script.Close()
             Socat.Kill()
             Socat.WaitForExit()
             Folder.Dispose()
@@ -64,6 +87,22 @@ Public Class SerialTests
             Dim Recorder As New InfoRecorder.InfoRecorder(Link.Port, Link.Folder.Path)
             Assert.Equal("Not able to sync", Assert.Throws(Of Exception)(Function() Recorder.GetCount()).Message)
             Assert.False(Link.Port.IsOpen)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The terminal takes the sync, the route command and the record count, then does not ACK the
+    ''' record: the push returns False.
+    ''' </summary>
+    <Fact>
+    Public Sub PushToSilentTerminalReturnsFalse()
+        Using Link As New Cable(False)
+            Dim Ack As String = InfoRecorder.InfoRecorder.MCD_ACK_CMD & InfoRecorder.InfoRecorder.MCD_TERM_TYPE_CMD
+            Link.Answer(3, Ack & InfoRecorder.InfoRecorder.MCD_HOST_TO_TERM_SYNC_CMD & vbCr,
+                        5, Ack & InfoRecorder.InfoRecorder.MCD_HOST_TO_TERM_SEQ_FILE_CMD_8 & vbCr,
+                        8, InfoRecorder.InfoRecorder.MCD_ACK_CMD)
+            Dim Recorder As New InfoRecorder.InfoRecorder(Link.Port, Link.Folder.Path)
+            Assert.False(Recorder.PutRoute("00000001" & vbCr))
         End Using
     End Sub
 
