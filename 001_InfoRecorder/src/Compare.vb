@@ -59,6 +59,7 @@ Public Class Compare
             End If
         Loop
 
+        sr.Close()
         sr = New StreamReader(m_CountCopy.FullName)
         Do Until sr.Peek = -1
             line = sr.ReadLine
@@ -67,6 +68,7 @@ Public Class Compare
             End If
         Loop
 
+        sr.Close()
         sr = New StreamReader(m_Master.FullName)
         Do Until sr.Peek = -1
             line = sr.ReadLine
@@ -76,6 +78,7 @@ Public Class Compare
                 MyMaster.Add(line.Substring(0, 8), line.Substring(8, 15))
             End If
         Loop
+        sr.Close()
 
     End Sub
 

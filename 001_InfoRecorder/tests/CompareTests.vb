@@ -13,6 +13,9 @@ Public Class CompareTests
             Counts.Master = New FileInfo(Folder.Write("trfbru.txt", "00000001BUNS           CSxxxx11111-22-33333-44" & vbCrLf &
                                                                     "00000003CHEESE         CSxxxx11111-22-33333-44" & vbCrLf))
             Counts.BuildCollections()
+            ' The three files are closed once read: no handle of this process points into the folder.
+            Dim OpenFiles As Process = Process.Start(New ProcessStartInfo("find", "/proc/" & Process.GetCurrentProcess.Id & "/fd -lname " & Folder.Path & "/*") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+            Assert.Equal("", OpenFiles.StandardOutput.ReadToEnd)
             Counts.BuildView()
 
             Dim Rows = Counts.DataGridViewCompare.Rows.Cast(Of DataGridViewRow).Where(Function(Row) Not Row.IsNewRow).Select(Function(Row) Row.Cells.Cast(Of DataGridViewCell).Select(Function(Cell) Cell.Value).ToArray).ToArray
