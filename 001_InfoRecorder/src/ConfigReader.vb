@@ -68,12 +68,11 @@ Public Class ConfigReader
                 If Section = "" Or Section = "C" Then
                     Dim ConfChildNode As XmlNode = xmldoc.SelectSingleNode("//configuration/connectionStrings")
                     If Not ConfChildNode Is Nothing Then
-                        For Each elm As Xml.XmlNode In ConfChildNode
+                        For Each elm As Xml.XmlNode In ConfChildNode.SelectNodes("add")
                             Setting = elm.Attributes.ItemOf("name").Value
                             ' Keeps the text after the last "Settings.", so "My.MySettings.Conn"
-                            ' gives "Conn". If "Settings." is absent, LastIndexOf gives -1 and the
-                            ' first 8 characters are dropped.
-                            Setting = Setting.Substring(Setting.LastIndexOf("Settings.") + 9)
+                            ' gives "Conn". A name without "Settings." is kept whole.
+                            If Setting.Contains("Settings.") Then Setting = Setting.Substring(Setting.LastIndexOf("Settings.") + 9)
                             If Not MyDico.Contains(Setting) Then
 
                                 m_AllSetting.Add(Setting, elm.Attributes.ItemOf("connectionString").Value)
@@ -87,13 +86,13 @@ Public Class ConfigReader
                 If Section = "" Or Section = "U" Then
                     Dim ConfChildNode As XmlNode = xmldoc.SelectSingleNode("//configuration/userSettings")
                     If Not ConfChildNode Is Nothing Then
-                        ' Only the first child is followed at each level. All siblings of the
-                        ' first "setting" element found are read.
+                        ' Only the first child element is followed at each level. All "setting"
+                        ' siblings of the first "setting" element found are read.
                         Dim FirstsSer As XmlNode = locate(ConfChildNode, "setting")
                         ' If no "setting" element is reached, locate returns a leaf and this
                         ' section is skipped.
                         If FirstsSer.Name = "setting" Then
-                            For Each elm As Xml.XmlNode In FirstsSer.ParentNode
+                            For Each elm As Xml.XmlNode In FirstsSer.ParentNode.SelectNodes("setting")
                                 If Not MyDico.Contains(elm.Attributes.ItemOf("name").Value) Then
                                     ' The value is the element's InnerText, which includes the
                                     ' text of its nested value element.
@@ -111,7 +110,7 @@ Public Class ConfigReader
                     If Not ConfChildNode Is Nothing Then
                         Dim FirstsSer As XmlNode = locate(ConfChildNode, "setting")
                         If FirstsSer.Name = "setting" Then
-                            For Each elm As Xml.XmlNode In FirstsSer.ParentNode
+                            For Each elm As Xml.XmlNode In FirstsSer.ParentNode.SelectNodes("setting")
                                 If Not MyDico.Contains(elm.Attributes.ItemOf("name").Value) Then
                                     m_AllSetting.Add(elm.Attributes.ItemOf("name").Value, elm.InnerText)
                                     MyDico.Add(elm.Attributes.ItemOf("name").Value, elm.Attributes.ItemOf("name").Value)
@@ -136,10 +135,11 @@ Public Class ConfigReader
         Dim CurParm As XmlNode
 
         CurParm = curnode
-        ' Stops at a node with the wanted name or at a node with no children.
-        Do Until (CurParm.Name = FinalName) Or CurParm.ChildNodes.Count = 0
+        ' Stops at a node with the wanted name or at a node with no child element; comments are
+        ' passed over.
+        Do Until (CurParm.Name = FinalName) Or CurParm.SelectSingleNode("*") Is Nothing
             locate(CurParm.FirstChild, FinalName)
-            CurParm = CurParm.FirstChild
+            CurParm = CurParm.SelectSingleNode("*")
         Loop
         Return CurParm
     End Function

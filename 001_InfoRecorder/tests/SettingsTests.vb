@@ -55,4 +55,22 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A config edited by hand, with comments and a cleared list of connection strings, is read
+    ''' whole; a connection string named without "Settings." keeps its name.
+    ''' </summary>
+    <Fact>
+    Public Sub ConfigReaderReadsEditedConfig()
+        Using Folder As New TestFolder
+            Dim Setting As String = "<!-- note --><setting name=""{0}"" serializeAs=""String""><value>{1}</value></setting>"
+            Dim Config As String = Folder.Write("edited.exe.config", "<configuration><connectionStrings><clear /><!-- note -->" &
+                "<add name=""Short"" connectionString=""a"" /><add name=""InfoRecorder.My.MySettings.Conn"" connectionString=""b"" /></connectionStrings>" &
+                "<userSettings><InfoRecorder.My.MySettings>" & String.Format(Setting, "Language", "FRA") & String.Format(Setting, "Password", "") & "</InfoRecorder.My.MySettings></userSettings>" &
+                "<applicationSettings><InfoRecorder.My.MySettings>" & String.Format(Setting, "CommPort", "COM2") & String.Format(Setting, "CommSpeed", "4800") & "</InfoRecorder.My.MySettings></applicationSettings></configuration>")
+            Dim Reader As New ConfigReader(Config, "")
+            Assert.Equal(New String() {"Short", "Conn", "Language", "Password", "CommPort", "CommSpeed"}, Reader.Entries.Keys.ToArray)
+            Assert.Equal(New String() {"a", "b", "FRA", "", "COM2", "4800"}, Reader.Entries.Values.ToArray)
+        End Using
+    End Sub
+
 End Class
