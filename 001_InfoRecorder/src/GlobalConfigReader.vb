@@ -77,6 +77,7 @@ Public Class GlobalConfigReader
                 If OneVersionFolder.Exists Then
                     ' Deletes recursively, including all files inside.
                     OneVersionFolder.Delete(True)
+                    Return True
                 Else
                     Throw New Exception(OneVersionFolder.Name & " n'existe pas")
                 End If
@@ -154,10 +155,13 @@ Public Class GlobalConfigReader
         Dim fs As New FileStream(m_SourceFile.FullName, FileMode.Open)
         Dim reader As XmlDictionaryReader = XmlDictionaryReader.CreateTextReader(fs, New XmlDictionaryReaderQuotas())
         Dim ser As New DataContractSerializer(GetType(Dictionary(Of String, String)))
-        ' Replaces the whole dictionary, so updates that were not saved are lost.
-        m_AllSetting = CType(ser.ReadObject(reader, True), Dictionary(Of String, String))
-        reader.Close()
-        fs.Close()
+        Try
+            ' Replaces the whole dictionary, so updates that were not saved are lost.
+            m_AllSetting = CType(ser.ReadObject(reader, True), Dictionary(Of String, String))
+        Finally
+            reader.Close()
+            fs.Close()
+        End Try
 
     End Sub
 

@@ -38,8 +38,8 @@ Public Class StringToTextFile
     ''' Writes the buffer as given, with no line break added.
     ''' </summary>
     Public Function PutTotext(ByVal buffer As String, ByVal Append As Boolean) As Boolean
+        Dim sw As StreamWriter = Nothing
         Try
-            Dim sw As StreamWriter
             ' Append only has effect when the file exists. Otherwise the file is created or
             ' overwritten.
             If mtext.Exists And Append Then
@@ -53,6 +53,8 @@ Public Class StringToTextFile
             Return True
         Catch ex As Exception
             Throw ex
+        Finally
+            If sw IsNot Nothing Then sw.Close()
         End Try
     End Function
 
