@@ -46,7 +46,7 @@ Public Class SoltalorInventory
             If AeCol.Contains(inWeekly(i).Substring(6, 8)) = False Then
                 AeCol.Add("W", inWeekly(i).Substring(6, 8), Nothing, Nothing)
             End If
-            myPor.currentVal = i + 1
+            myPor.currentVal = myPor.currentVal + 1
             If myPor.OkToRaise = True Then
                 RaiseEvent PourcentageDone(Me, myPor)
             End If
@@ -56,7 +56,7 @@ Public Class SoltalorInventory
             If AeCol.Contains(inMonthly(i).Substring(6, 8)) = False Then
                 AeCol.Add("M", inMonthly(i).Substring(6, 8), Nothing, Nothing)
             End If
-            myPor.currentVal = i + 1
+            myPor.currentVal = myPor.currentVal + 1
             If myPor.OkToRaise = True Then
                 RaiseEvent PourcentageDone(Me, myPor)
             End If
@@ -73,7 +73,7 @@ Public Class SoltalorInventory
                 strToReturn = strToReturn & inMaster(i).Substring(29, 5) & inMaster(i).Substring(35, 2)
                 strToReturn = strToReturn & inMaster(i).Substring(38, 5) & inMaster(i).Substring(44, 2) & Chr(&HD)
             End If
-            myPor.currentVal = i + 1
+            myPor.currentVal = myPor.currentVal + 1
             If myPor.OkToRaise = True Then
                 RaiseEvent PourcentageDone(Me, myPor)
             End If

@@ -68,7 +68,7 @@ Public Class Translator
 
                 Dim newLine As DataRow
                 newLine = m_TransTBL.NewRow
-                newLine("key") = Key
+                newLine("key") = Key.Trim
                 For Each myentry As KeyValuePair(Of String, String) In Entries
                     newLine(myentry.Key) = myentry.Value
                 Next
