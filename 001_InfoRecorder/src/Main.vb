@@ -221,8 +221,8 @@ Public Class Main
         End If
 
         Try
-            ' If the read fails, StrTrfInv stays "" and that empty string is still converted and
-            ' written to the route file.
+            ' ReadFromText returns True or throws, so a file that cannot be read ends in the
+            ' Catch below and nothing is written.
             If TxTrfInv.ReadFromText Then
                 StrTrfInv = TxTrfInv.StringBuffer
             End If
