@@ -228,7 +228,7 @@ Public Class frmMain
                     bReturn = True
                 Else
                     txtConfigPath.Text = oFile.FullName & " NOT FOUND"
-                    oFile.Create()
+                    oFile.Create().Close()
                 End If
             Else
                 txtConfigPath.Text = msFolderPath & " NOT FOUND"
