@@ -90,8 +90,8 @@ Public Class Admin
             End If
         Next
 
-        ' The file is rewritten only when AnyUPdate is set.
-        If GlobSettings.AnyUPdate Then GlobSettings.SaveToFile()
+        ' The file is rewritten only when AnyUpdate is set.
+        If GlobSettings.AnyUpdate Then GlobSettings.SaveToFile()
     End Sub
 
     Private Sub ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelete.Click

@@ -88,11 +88,11 @@ Public Class ConfigReader
                     If Not ConfChildNode Is Nothing Then
                         ' Only the first child element is followed at each level. All "setting"
                         ' siblings of the first "setting" element found are read.
-                        Dim FirstsSer As XmlNode = locate(ConfChildNode, "setting")
+                        Dim FirstSetting As XmlNode = locate(ConfChildNode, "setting")
                         ' If no "setting" element is reached, locate returns a leaf and this
                         ' section is skipped.
-                        If FirstsSer.Name = "setting" Then
-                            For Each elm As Xml.XmlNode In FirstsSer.ParentNode.SelectNodes("setting")
+                        If FirstSetting.Name = "setting" Then
+                            For Each elm As Xml.XmlNode In FirstSetting.ParentNode.SelectNodes("setting")
                                 If Not MyDico.Contains(elm.Attributes.ItemOf("name").Value) Then
                                     ' The value is the element's InnerText, which includes the
                                     ' text of its nested value element.
@@ -108,9 +108,9 @@ Public Class ConfigReader
                 If Section = "" Or Section = "A" Then
                     Dim ConfChildNode As XmlNode = xmldoc.SelectSingleNode("//configuration/applicationSettings")
                     If Not ConfChildNode Is Nothing Then
-                        Dim FirstsSer As XmlNode = locate(ConfChildNode, "setting")
-                        If FirstsSer.Name = "setting" Then
-                            For Each elm As Xml.XmlNode In FirstsSer.ParentNode.SelectNodes("setting")
+                        Dim FirstSetting As XmlNode = locate(ConfChildNode, "setting")
+                        If FirstSetting.Name = "setting" Then
+                            For Each elm As Xml.XmlNode In FirstSetting.ParentNode.SelectNodes("setting")
                                 If Not MyDico.Contains(elm.Attributes.ItemOf("name").Value) Then
                                     m_AllSetting.Add(elm.Attributes.ItemOf("name").Value, elm.InnerText)
                                     MyDico.Add(elm.Attributes.ItemOf("name").Value, elm.Attributes.ItemOf("name").Value)

@@ -19,7 +19,7 @@ Public Class GlobalConfigReader
     ''' <summary>
     ''' A missing key returns vbNullChar, a one-character string, not an empty string.
     ''' </summary>
-    Default Public ReadOnly Property Entrie(ByVal Key As String) As String
+    Default Public ReadOnly Property Entry(ByVal Key As String) As String
         Get
             If m_AllSetting.ContainsKey(Key) Then
                 Return m_AllSetting.Item(Key)
@@ -38,7 +38,7 @@ Public Class GlobalConfigReader
     ''' <summary>
     ''' True once Update has changed any key since construction. Saving does not reset it.
     ''' </summary>
-    Public ReadOnly Property AnyUPdate() As Boolean
+    Public ReadOnly Property AnyUpdate() As Boolean
         Get
             If m_status.Count > 0 Then Return True Else Return False
         End Get

@@ -26,7 +26,7 @@ Public Class Main
 
 #Region "Events"
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         My.Settings.TakeVersionValues(New GlobalConfigReader(Application.CompanyName, Application.ProductName, Application.ProductVersion))
 
         ' CanaPath must point to an existing folder: GetDirectories throws here, and nothing in

@@ -17,7 +17,7 @@ Public Class Translator
         End Set
     End Property
 
-    Public ReadOnly Property SourceFullNamed() As String
+    Public ReadOnly Property SourceFullName() As String
         Get
             Return m_resourceFile.FullName
         End Get

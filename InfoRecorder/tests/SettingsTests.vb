@@ -10,7 +10,7 @@ Public Class SettingsTests
             Dim OldSettings As New GlobalConfigReader(TestFolder.Company, "InfoRecorder", Older.Version)
             Assert.True(OldSettings.Update("CanaPath", "/old/path"))
             Assert.False(OldSettings.Update("NoSuchSetting", "x"))
-            Assert.True(OldSettings.AnyUPdate)
+            Assert.True(OldSettings.AnyUpdate)
             OldSettings.SaveToFile()
 
             ' A new version starts from the shipped settings and sees the older one.

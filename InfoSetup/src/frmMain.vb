@@ -277,7 +277,7 @@ Public Class frmMain
         Dim bReturn As Boolean = False
         Try
             ' Any missing table or row throws, and the jump to the Catch also skips
-            ' CreatedBatchFiles. For indexes 1 and 2 nothing is written, but the batch files are
+            ' CreateBatchFiles. For indexes 1 and 2 nothing is written, but the batch files are
             ' still made.
             Select Case cboVersion.SelectedIndex
                 Case 0
@@ -301,7 +301,7 @@ Public Class frmMain
                     moDS.WriteXml(msConfigFile)
             End Select
 
-            CreatedBatchFiles()
+            CreateBatchFiles()
 
             bReturn = True
         Catch ex As Exception
@@ -309,7 +309,7 @@ Public Class frmMain
         End Try
         Return bReturn
     End Function
-    Private Sub CreatedBatchFiles()
+    Private Sub CreateBatchFiles()
         Dim sText As String = ""
         Dim sBatch As String = ""
         Try
@@ -365,7 +365,7 @@ Public Class frmMain
     Private Sub cmdOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpen.Click
         Try
             ' The full path, as Mono maps sEXE's backslashes for the file checks but not for Start.
-            Me.RunMyProccess(System.IO.Path.GetFullPath(Me.sEXE))
+            Me.RunMyProcess(System.IO.Path.GetFullPath(Me.sEXE))
         Catch ex As Exception
         End Try
     End Sub
@@ -373,7 +373,7 @@ Public Class frmMain
     ''' With UseShellExecute False, sPath must be an executable. An empty WorkingDirectory means
     ''' this process's current folder. ExitCode is read only after WaitForExit.
     ''' </summary>
-    Public Function RunMyProccess(ByVal sPath As String, Optional ByVal sArguments As String = "", Optional ByVal bShowWindows As Boolean = True, Optional ByVal bWait As Boolean = False, Optional ByVal sWorkingDir As String = "", Optional ByVal ShellExecute As Boolean = False) As Boolean
+    Public Function RunMyProcess(ByVal sPath As String, Optional ByVal sArguments As String = "", Optional ByVal bShowWindows As Boolean = True, Optional ByVal bWait As Boolean = False, Optional ByVal sWorkingDir As String = "", Optional ByVal ShellExecute As Boolean = False) As Boolean
         Dim bReturn As Boolean = False
         Try
             Dim MyProcess As System.Diagnostics.Process
