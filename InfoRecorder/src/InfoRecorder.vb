@@ -159,13 +159,13 @@ Public Class InfoRecorder
                 If RegCommand(FileCommand) = True Then
                     numRecTotal = CInt(strToSplit.Length - 1)
                     If PutNumRecord(numRecTotal) = False Then Return False
-                    Dim myPor As New PercentageDone(1, numRecTotal)
+                    Dim myPer As New PercentageDone(1, numRecTotal)
                     Dim ret As String
 
                     For i As Integer = 0 To numRecTotal - 1
-                        myPor.currentVal = i + 1
-                        If myPor.OkToRaise = True Then
-                            RaiseEvent PourcentageDone(Me, myPor)
+                        myPer.currentVal = i + 1
+                        If myPer.OkToRaise = True Then
+                            RaiseEvent PourcentageDone(Me, myPer)
                         End If
                         ' Each record goes out with its CR and must be answered by an ACK, else
                         ' False is returned. The port is still closed in Finally.

@@ -27,7 +27,7 @@ Public Class SoltalorInventory
         Dim strToReturn As String = ""
 
         ' The total covers the lines of all four files.
-        Dim myPor As New PercentageDone(1, CInt(inDaily.Length + inWeekly.Length + inMonthly.Length + inMaster.Length - 4))
+        Dim myPer As New PercentageDone(1, CInt(inDaily.Length + inWeekly.Length + inMonthly.Length + inMaster.Length - 4))
         numRecTotal = CInt(inDaily.Length - 1)
         For i As Integer = 0 To numRecTotal - 1
             ' Items are keyed by the 8 chars at offset 6, so list lines must be at least 14 chars.
@@ -36,9 +36,9 @@ Public Class SoltalorInventory
             If AeCol.Contains(inDaily(i).Substring(6, 8)) = False Then
                 AeCol.Add("D", inDaily(i).Substring(6, 8), Nothing, Nothing)
             End If
-            myPor.currentVal = i + 1
-            If myPor.OkToRaise = True Then
-                RaiseEvent PourcentageDone(Me, myPor)
+            myPer.currentVal = i + 1
+            If myPer.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
         numRecTotal = CInt(inWeekly.Length - 1)
@@ -46,9 +46,9 @@ Public Class SoltalorInventory
             If AeCol.Contains(inWeekly(i).Substring(6, 8)) = False Then
                 AeCol.Add("W", inWeekly(i).Substring(6, 8), Nothing, Nothing)
             End If
-            myPor.currentVal = myPor.currentVal + 1
-            If myPor.OkToRaise = True Then
-                RaiseEvent PourcentageDone(Me, myPor)
+            myPer.currentVal = myPer.currentVal + 1
+            If myPer.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
         numRecTotal = CInt(inMonthly.Length - 1)
@@ -56,9 +56,9 @@ Public Class SoltalorInventory
             If AeCol.Contains(inMonthly(i).Substring(6, 8)) = False Then
                 AeCol.Add("M", inMonthly(i).Substring(6, 8), Nothing, Nothing)
             End If
-            myPor.currentVal = myPor.currentVal + 1
-            If myPor.OkToRaise = True Then
-                RaiseEvent PourcentageDone(Me, myPor)
+            myPer.currentVal = myPer.currentVal + 1
+            If myPer.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
         numRecTotal = CInt(inMaster.Length - 1)
@@ -73,30 +73,30 @@ Public Class SoltalorInventory
                 strToReturn = strToReturn & inMaster(i).Substring(29, 5) & inMaster(i).Substring(35, 2)
                 strToReturn = strToReturn & inMaster(i).Substring(38, 5) & inMaster(i).Substring(44, 2) & Chr(&HD)
             End If
-            myPor.currentVal = myPor.currentVal + 1
-            If myPor.OkToRaise = True Then
-                RaiseEvent PourcentageDone(Me, myPor)
+            myPer.currentVal = myPer.currentVal + 1
+            If myPer.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
 
         Return strToReturn
     End Function
     Function TrfinvToRoute(ByVal trfinv As String) As String
-        Dim inDaily() As String = Split(trfinv, Chr(&HD) & Chr(&HA))
+        Dim inTrfinv() As String = Split(trfinv, Chr(&HD) & Chr(&HA))
         Dim numRecTotal As Integer = 0
         Dim strToReturn As String = ""
-        numRecTotal = CInt(inDaily.Length - 1)
-        Dim myPor As New PercentageDone(1, numRecTotal)
+        numRecTotal = CInt(inTrfinv.Length - 1)
+        Dim myPer As New PercentageDone(1, numRecTotal)
 
         For i As Integer = 0 To numRecTotal - 1
 
             ' Emits CR-terminated 8-char item records, the form PutOneFile splits on.
-            strToReturn = strToReturn & inDaily(i).Substring(6, 8)
+            strToReturn = strToReturn & inTrfinv(i).Substring(6, 8)
             strToReturn = strToReturn & Chr(&HD)
 
-            myPor.currentVal = i + 1
-            If myPor.OkToRaise = True Then
-                RaiseEvent PourcentageDone(Me, myPor)
+            myPer.currentVal = i + 1
+            If myPer.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
 
@@ -104,27 +104,27 @@ Public Class SoltalorInventory
     End Function
     Function RouteToItrfInv(ByVal Count As String) As String
         ' Count records are CR-separated, matching what the terminal's records are joined with.
-        Dim inDaily() As String = Split(Count, vbCr)
+        Dim inCount() As String = Split(Count, vbCr)
         Dim numRecTotal As Integer = 0
         Dim strToReturn As String = ""
         Dim tempString As String
-        numRecTotal = CInt(inDaily.Length - 1)
-        Dim myPor As New PercentageDone(1, numRecTotal)
+        numRecTotal = CInt(inCount.Length - 1)
+        Dim myPer As New PercentageDone(1, numRecTotal)
 
         For i As Integer = 0 To numRecTotal - 1
 
             tempString = ITrFInvMask
 
-            tempString = tempString.Replace(WrinMask, inDaily(i).Substring(0, 8))
+            tempString = tempString.Replace(WrinMask, inCount(i).Substring(0, 8))
             ' The 9-digit quantity is divided by 100 and formatted as a whole number. For example,
             ' "000012345" gives 123.45, written as "000000123".
-            tempString = tempString.Replace(QtyMask, Format(CDbl(inDaily(i).Substring(8, 9)) / 100, "000000000"))
+            tempString = tempString.Replace(QtyMask, Format(CDbl(inCount(i).Substring(8, 9)) / 100, "000000000"))
 
             strToReturn = strToReturn & tempString
             strToReturn = strToReturn & Chr(&HD)
-            myPor.currentVal = i + 1
-            If myPor.OkToRaise = True Then
-                RaiseEvent PourcentageDone(Me, myPor)
+            myPer.currentVal = i + 1
+            If myPer.OkToRaise = True Then
+                RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
 

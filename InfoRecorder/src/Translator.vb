@@ -277,9 +277,9 @@ Public Class Translator
 
                         ' One column per Language member, named by the enum, which is how
                         ' Translate finds it.
-                        Dim TypeFra As New DataColumn(lang.ToString)
-                        TypeFra.DataType = Type.GetType("System.String")
-                        m_TransTBL.Columns.Add(TypeFra)
+                        Dim TypeLang As New DataColumn(lang.ToString)
+                        TypeLang.DataType = Type.GetType("System.String")
+                        m_TransTBL.Columns.Add(TypeLang)
                     Next
 
                     m_resourceFile.Refresh()

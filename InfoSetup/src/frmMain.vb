@@ -106,14 +106,14 @@ Public Class frmMain
     Public Function FileExists(ByVal sFile As String, Optional ByVal DeleteIfFound As Boolean = False) As Boolean
         Dim bReturn As Boolean = False
         Try
-            Dim oFolder As System.IO.FileInfo
+            Dim oFile As System.IO.FileInfo
             If Not (sFile.ToString = "") Then
-                oFolder = New System.IO.FileInfo(sFile)
-                If oFolder.Exists Then
+                oFile = New System.IO.FileInfo(sFile)
+                If oFile.Exists Then
                     bReturn = True
-                    If DeleteIfFound Then oFolder.Delete() : bReturn = False
+                    If DeleteIfFound Then oFile.Delete() : bReturn = False
                 End If
-                oFolder = Nothing
+                oFile = Nothing
             End If
         Catch ex As Exception
         End Try
