@@ -58,7 +58,7 @@ Public Class InfoRecorder
     Public Function GetVersion() As String
         Try
             MyOpen()
-            MyWrite("?")
+            MyWrite(MCD_HOST_Version)
             ' Returns whatever arrived within the wait, which may be fewer or more than 67 chars.
             Return MyRead(67)
         Catch ex As TimeoutException
@@ -157,7 +157,7 @@ Public Class InfoRecorder
             If SyncCommand() = True Then 'Host sends SYNC command to terminal; Terminal returns SYNC reply. 
                 'The SYNC command must always return successfully before any other commands are issued.
                 If RegCommand(FileCommand) = True Then
-                    numRecTotal = CInt(strToSplit.Length - 1)
+                    numRecTotal = strToSplit.Length - 1
                     If PutNumRecord(numRecTotal) = False Then Return False
                     Dim myPer As New PercentageDone(1, numRecTotal)
                     Dim ret As String
@@ -171,7 +171,7 @@ Public Class InfoRecorder
                         ' False is returned. The port is still closed in Finally.
                         MyWrite(strToSplit(i) & MCD_END_OF_RECORD)
                         ret = MyRead(1)
-                        If Left(ret, 1) <> CStr(MCD_ACK_CMD) Then
+                        If Left(ret, 1) <> MCD_ACK_CMD Then
                             Return False
                         End If
                     Next
@@ -202,21 +202,21 @@ Public Class InfoRecorder
     Private Sub MyOpen()
         mPort.Open()
         If mtext IsNot Nothing Then
-            mtext.Text = mtext.Text & mPort.PortName & " openned " & Chr(&HD) & Chr(&HA)
+            mtext.Text = mtext.Text & mPort.PortName & " openned " & vbCrLf
         End If
     End Sub
 
     Private Sub MyClose()
         mPort.Close()
         If mtext IsNot Nothing Then
-            mtext.Text = mtext.Text & mPort.PortName & " closed " & Chr(&HD) & Chr(&HA)
+            mtext.Text = mtext.Text & mPort.PortName & " closed " & vbCrLf
         End If
     End Sub
 
     Private Sub MyWrite(ByVal stuff As String)
         mPort.Write(stuff)
         If mtext IsNot Nothing Then
-            mtext.Text = mtext.Text & ">" & stuff & Chr(&HD) & Chr(&HA)
+            mtext.Text = mtext.Text & ">" & stuff & vbCrLf
         End If
     End Sub
 
@@ -238,7 +238,7 @@ Public Class InfoRecorder
         Loop
 
         If mtext IsNot Nothing Then
-            mtext.Text = mtext.Text & "<" & myret & Chr(&HD) & Chr(&HA)
+            mtext.Text = mtext.Text & "<" & myret & vbCrLf
         End If
         Return myret
 

@@ -18,17 +18,17 @@ Public Class SoltalorInventory
     ''' </summary>
     Function TrfbruToMaster(ByVal Daily As String, ByVal Weekly As String, ByVal Monthly As String, ByVal Master As String) As String
 
-        Dim inDaily() As String = Split(Daily, Chr(&HD) & Chr(&HA))
-        Dim inWeekly() As String = Split(Weekly, Chr(&HD) & Chr(&HA))
-        Dim inMonthly() As String = Split(Monthly, Chr(&HD) & Chr(&HA))
-        Dim inMaster() As String = Split(Master, Chr(&HD) & Chr(&HA))
+        Dim inDaily() As String = Split(Daily, vbCrLf)
+        Dim inWeekly() As String = Split(Weekly, vbCrLf)
+        Dim inMonthly() As String = Split(Monthly, vbCrLf)
+        Dim inMaster() As String = Split(Master, vbCrLf)
         Dim AeCol As New Collection
         Dim numRecTotal As Integer = 0
         Dim strToReturn As String = ""
 
         ' The total covers the lines of all four files.
-        Dim myPer As New PercentageDone(1, CInt(inDaily.Length + inWeekly.Length + inMonthly.Length + inMaster.Length - 4))
-        numRecTotal = CInt(inDaily.Length - 1)
+        Dim myPer As New PercentageDone(1, inDaily.Length + inWeekly.Length + inMonthly.Length + inMaster.Length - 4)
+        numRecTotal = inDaily.Length - 1
         For i As Integer = 0 To numRecTotal - 1
             ' Items are keyed by the 8 chars at offset 6, so list lines must be at least 14 chars.
             ' The Contains check is needed because Collection.Add throws on a duplicate key. Daily
@@ -41,7 +41,7 @@ Public Class SoltalorInventory
                 RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
-        numRecTotal = CInt(inWeekly.Length - 1)
+        numRecTotal = inWeekly.Length - 1
         For i As Integer = 0 To numRecTotal - 1
             If AeCol.Contains(inWeekly(i).Substring(6, 8)) = False Then
                 AeCol.Add("W", inWeekly(i).Substring(6, 8), Nothing, Nothing)
@@ -51,7 +51,7 @@ Public Class SoltalorInventory
                 RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
-        numRecTotal = CInt(inMonthly.Length - 1)
+        numRecTotal = inMonthly.Length - 1
         For i As Integer = 0 To numRecTotal - 1
             If AeCol.Contains(inMonthly(i).Substring(6, 8)) = False Then
                 AeCol.Add("M", inMonthly(i).Substring(6, 8), Nothing, Nothing)
@@ -61,7 +61,7 @@ Public Class SoltalorInventory
                 RaiseEvent PourcentageDone(Me, myPer)
             End If
         Next
-        numRecTotal = CInt(inMaster.Length - 1)
+        numRecTotal = inMaster.Length - 1
         For i As Integer = 0 To numRecTotal - 1
             ' Master lines must be at least 46 chars. Each output record is 40 chars plus CR: 8
             ' item, 2, 15, the D/W/M letter, 5, 2, 5, 2. Master chars 34, 37 and 43 are dropped.
@@ -71,7 +71,7 @@ Public Class SoltalorInventory
                 strToReturn = strToReturn & inMaster(i).Substring(8, 15)
                 strToReturn = strToReturn & AeCol(inMaster(i).Substring(0, 8))
                 strToReturn = strToReturn & inMaster(i).Substring(29, 5) & inMaster(i).Substring(35, 2)
-                strToReturn = strToReturn & inMaster(i).Substring(38, 5) & inMaster(i).Substring(44, 2) & Chr(&HD)
+                strToReturn = strToReturn & inMaster(i).Substring(38, 5) & inMaster(i).Substring(44, 2) & vbCr
             End If
             myPer.currentVal = myPer.currentVal + 1
             If myPer.OkToRaise = True Then
@@ -82,17 +82,17 @@ Public Class SoltalorInventory
         Return strToReturn
     End Function
     Function TrfinvToRoute(ByVal trfinv As String) As String
-        Dim inTrfinv() As String = Split(trfinv, Chr(&HD) & Chr(&HA))
+        Dim inTrfinv() As String = Split(trfinv, vbCrLf)
         Dim numRecTotal As Integer = 0
         Dim strToReturn As String = ""
-        numRecTotal = CInt(inTrfinv.Length - 1)
+        numRecTotal = inTrfinv.Length - 1
         Dim myPer As New PercentageDone(1, numRecTotal)
 
         For i As Integer = 0 To numRecTotal - 1
 
             ' Emits CR-terminated 8-char item records, the form PutOneFile splits on.
             strToReturn = strToReturn & inTrfinv(i).Substring(6, 8)
-            strToReturn = strToReturn & Chr(&HD)
+            strToReturn = strToReturn & vbCr
 
             myPer.currentVal = i + 1
             If myPer.OkToRaise = True Then
@@ -108,7 +108,7 @@ Public Class SoltalorInventory
         Dim numRecTotal As Integer = 0
         Dim strToReturn As String = ""
         Dim tempString As String
-        numRecTotal = CInt(inCount.Length - 1)
+        numRecTotal = inCount.Length - 1
         Dim myPer As New PercentageDone(1, numRecTotal)
 
         For i As Integer = 0 To numRecTotal - 1
@@ -121,7 +121,7 @@ Public Class SoltalorInventory
             tempString = tempString.Replace(QtyMask, Format(CDbl(inCount(i).Substring(8, 9)) / 100, "000000000"))
 
             strToReturn = strToReturn & tempString
-            strToReturn = strToReturn & Chr(&HD)
+            strToReturn = strToReturn & vbCr
             myPer.currentVal = i + 1
             If myPer.OkToRaise = True Then
                 RaiseEvent PourcentageDone(Me, myPer)

@@ -46,7 +46,7 @@ Public Class frmMain
         ' The stored value has to be 0 to 3, the item count of cboVersion. It is set before
         ' loading because LoadSettings picks the table layout from it. Setting it also runs
         ' cboVersion_SelectedIndexChanged.
-        Me.cboVersion.SelectedIndex = CInt(ReadIni("Settings", "Version", CStr(0)))
+        Me.cboVersion.SelectedIndex = CInt(ReadIni("Settings", "Version", "0"))
         ' Creates moDS, so it has to run before cmdLoad_Click. When the config file is missing,
         ' msConfigFile stays empty, XMLToDS returns False and nothing is loaded.
         FindConfigFile()
