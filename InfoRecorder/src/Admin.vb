@@ -1,4 +1,3 @@
-Imports Microsoft.Win32
 Public Class Admin
     Private SettingTable As DataTable
     Dim GlobSettings As New GlobalConfigReader(Application.CompanyName, Application.ProductName, Application.ProductVersion)
@@ -23,9 +22,6 @@ Public Class Admin
         Dim Row As DataRow
         Dim ColSetName As System.Data.DataColumn = New System.Data.DataColumn("SetName")
         Dim ColSetValue As System.Data.DataColumn
-        Dim ColSetDesc As System.Data.DataColumn
-        Dim Key As String = ""
-        Dim Reg As RegistryKey = Registry.LocalMachine
 
         Try
             ColSetName.DataType = System.Type.GetType("System.String")
@@ -36,7 +32,6 @@ Public Class Admin
             ColSetValue.DataType = System.Type.GetType("System.String")
             SettingTable.Columns.Add(ColSetValue)
 
-            ColSetName.DataType = System.Type.GetType("System.String")
             SettingTable.Columns.Add("Desc")
 
             For Each kv As KeyValuePair(Of String, String) In GlobSettings.Entries

@@ -138,7 +138,6 @@ Public Class ConfigReader
         ' Stops at a node with the wanted name or at a node with no child element; comments are
         ' passed over.
         Do Until (CurParm.Name = FinalName) Or CurParm.SelectSingleNode("*") Is Nothing
-            locate(CurParm.FirstChild, FinalName)
             CurParm = CurParm.SelectSingleNode("*")
         Loop
         Return CurParm

@@ -143,7 +143,6 @@ Public Class GlobalConfigReader
     End Function
 
     Public Sub SaveToFile()
-        Console.WriteLine("Creating a Person object and serializing it.")
         ' FileMode.Create overwrites any existing file.
         Dim fs As New FileStream(m_SourceFile.FullName, FileMode.Create)
         Dim ser As New DataContractSerializer(GetType(Dictionary(Of String, String)))

@@ -159,7 +159,6 @@ Public Class Main
     'put the route to info recorder
     Private Sub ButtonPutRoute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPutRoute.Click
 
-        Dim StrRoute As String = ""
         Dim TxRoute As StringToTextFile
 
         TxRoute = New StringToTextFile(MyRoute.FullName)
@@ -185,7 +184,6 @@ Public Class Main
     'put the master on info recorder
     Private Sub ButtonPutMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPutMaster.Click
 
-        Dim StrMaster As String = ""
         Dim TxMaster As StringToTextFile
 
         TxMaster = New StringToTextFile(MyMaster.FullName)

@@ -18,15 +18,9 @@ Public Class StringToTextFile
 
     Public ReadOnly Property LineCount() As Integer
         Get
-            Dim tmp As String()
-            Dim str As String
-            Dim curseurs As Integer
-            str = mstring
             ' Counts pieces separated by CR. A trailing CR adds one empty piece, and text with LF
             ' alone counts as one line.
-            tmp = Split(str, vbCr)
-            curseurs = tmp.Length
-            Return curseurs
+            Return Split(mstring, vbCr).Length
         End Get
     End Property
 

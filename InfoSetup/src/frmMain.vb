@@ -392,9 +392,7 @@ Public Class frmMain
             If bWait Then MyProcess.WaitForExit()
             bReturn = True
             If bWait Then
-                Dim nReturn As Integer = MyProcess.ExitCode
-                Dim sTest As String = nReturn.ToString
-                Debug.Print(sTest)
+                Debug.Print(MyProcess.ExitCode.ToString)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -404,12 +402,11 @@ Public Class frmMain
     Public Function WriteTextToFile(ByVal sText As String, ByVal sFile As String) As Boolean
         Dim bReturn As Boolean = False
         Try
-            Dim sExportFilename As String = sFile
-            Dim oTextFile As New System.IO.FileInfo(sExportFilename)
+            Dim oTextFile As New System.IO.FileInfo(sFile)
             Dim objWriter As System.IO.StreamWriter
 
             ' Appends when the file exists, else creates it. A newline always follows sText.
-            If oTextFile.Exists Then objWriter = System.IO.File.AppendText(sExportFilename) Else objWriter = System.IO.File.CreateText(sExportFilename)
+            If oTextFile.Exists Then objWriter = System.IO.File.AppendText(sFile) Else objWriter = System.IO.File.CreateText(sFile)
             objWriter.Write(sText & ControlChars.NewLine)
             objWriter.Flush()
             objWriter.Close()
