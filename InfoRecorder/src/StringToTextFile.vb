@@ -43,7 +43,6 @@ Public Class StringToTextFile
             End If
 
             sw.Write(buffer)
-            sw.Close()
             Return True
         Catch ex As Exception
             Throw ex
